@@ -97,5 +97,12 @@ Module AudioIdiomas
         End If
     End Sub
 
+    ''' <summary>
+    ''' Plays, in the background, the deboarding announcement in the destination's language.
+    ''' </summary>
+    Public Sub AudioDesembarque()
+        My.Computer.Audio.Play(CarpetaEjecucion & "audio\" & IADes & "\desembarque.wav", AudioPlayMode.Background)
+    End Sub
+
 
 End Module

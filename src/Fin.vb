@@ -49,6 +49,9 @@ Public Class Fin
         If aux = "1" Then
 
             Button2.Visible = False
+            LabelMillas.Visible = True
+            LabelSalida.Visible = True
+            Button1.Visible = True
 
             Try
                 Dim data_adapter As New MySqlDataAdapter("SELECT distancia_recorrida,takeoff,despegue,touchdown,aterrizaje,tiempo_vuelo,combustible,FOB,consumido,toma,valoracion,saldo from pireps WHERE reservasID = @reservasID", connection)
@@ -58,27 +61,27 @@ Public Class Fin
 
                 ' Row 0 must exist. An empty result throws and lands in the catch as a database
                 ' error.
-                LabelMillas.Text = "Millas: " & data_table(0)(0).ToString
-                LabelSalida.Text = "Salida : " & UnixToDate(data_table(0)(1)).ToString
-                LabelDespegue.Text = "Despegue: " & UnixToDate(data_table(0)(2)).ToString
+                LabelMillas.Text = "Millas: " & data_table.Rows(0)(0).ToString
+                LabelSalida.Text = "Salida : " & UnixToDate(data_table.Rows(0)(1)).ToString
+                LabelDespegue.Text = "Despegue: " & UnixToDate(data_table.Rows(0)(2)).ToString
                 ' Indexes follow the SELECT column order: column 4 (aterrizaje) goes to Aterrizaje
                 ' and column 3 (touchdown) to Llegada. Reordering the query changes every label.
-                LabelAterrizaje.Text = "Aterrizaje: " & UnixToDate(data_table(0)(4)).ToString
-                LabelLlegada.Text = "Llegada: " & UnixToDate(data_table(0)(3)).ToString
+                LabelAterrizaje.Text = "Aterrizaje: " & UnixToDate(data_table.Rows(0)(4)).ToString
+                LabelLlegada.Text = "Llegada: " & UnixToDate(data_table.Rows(0)(3)).ToString
 
                 Dim aux1 As Integer
                 ' tiempo_vuelo is taken as minutes and turned into seconds for UnixToHour, so 95
                 ' becomes 5700 and shows "01:35". Flights of 24 hours or more wrap, so 1500
                 ' minutes shows "01:00".
-                aux1 = CInt(data_table(0)(5)) * 60
+                aux1 = CInt(data_table.Rows(0)(5)) * 60
 
                 LabelTiempo.Text = "tiempo de vuelo: " + UnixToHour(aux1.ToString)
-                Label7.Text = "Combustible: " & data_table(0)(6).ToString
-                Label8.Text = "FOB: " & data_table(0)(7).ToString & " Kg."
-                Label9.Text = "Consumido: " & data_table(0)(8).ToString & " Kg."
-                Label10.Text = "Toma: " & data_table(0)(9).ToString & " f/m"
-                Label11.Text = "Valoración: " & data_table(0)(10).ToString
-                Label12.Text = "Saldo: " & data_table(0)(11).ToString
+                Label7.Text = "Combustible: " & data_table.Rows(0)(6).ToString
+                Label8.Text = "FOB: " & data_table.Rows(0)(7).ToString & " Kg."
+                Label9.Text = "Consumido: " & data_table.Rows(0)(8).ToString & " Kg."
+                Label10.Text = "Toma: " & data_table.Rows(0)(9).ToString & " f/m"
+                Label11.Text = "Valoración: " & data_table.Rows(0)(10).ToString
+                Label12.Text = "Saldo: " & data_table.Rows(0)(11).ToString
 
 
                 Dim data_adapter1 As New MySqlDataAdapter("SELECT evento,valor from vuelo_eventos WHERE reservasID = @reservasID", connection)

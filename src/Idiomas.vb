@@ -312,4 +312,11 @@ Module Idiomas
             PirepManualMensaje = "Êtes-vous sûr? Le vol sera signalé"
         End If
     End Sub
+
+    ''' <summary>
+    ''' Puts the flag of Variables.Idioma (the image ES, EN, DE or FR) on Inicio.
+    ''' </summary>
+    Public Sub SetBandera()
+        Inicio.PictureBox1.Image = My.Resources.ResourceManager.GetObject(Variables.Idioma)
+    End Sub
 End Module
