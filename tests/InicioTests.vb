@@ -85,6 +85,10 @@ Public Class InicioTests
         Fase(inicio, StatusApp, "gs=200", "onground=0", "engines=1", "agl=4000", "msl=4500")
         Fase(inicio, StatusLand, "gs=140", "onground=0", "engines=1", "agl=200", "msl=700", "vs=-700")
         Fase(inicio, StatusAterrizado, "gs=130", "onground=1", "engines=1", "msl=500", "vs=-250")
+        ' The landing rate is the one of the touchdown, not of the roll after it.
+        Simular("gs=130", "onground=1", "engines=1", "msl=500", "vs=-50")
+        Dim antes = LineaStatus(16)
+        Esperar("a tick of the landing roll", Function() LineaStatus(16) <> antes)
         Fase(inicio, StatusRpuerta, "gs=20", "onground=1", "engines=1", "msl=500", "vs=0")
         Fase(inicio, StatusDes, "gs=0", "onground=1", "engines=0", "msl=500", "fob=4321")
         Esperar("Fin opened", Function() Application.OpenForms("Fin") IsNot Nothing)
