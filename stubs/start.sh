@@ -11,9 +11,7 @@ if ! mysqladmin ping >/dev/null 2>&1; then
     for i in $(seq 60); do mysqladmin ping >/dev/null 2>&1 && break; sleep 1; done
 fi
 mysql -e "CREATE DATABASE IF NOT EXISTS XSNbd;
-    CREATE USER IF NOT EXISTS 'ixdedex'@'localhost' IDENTIFIED BY 'ixdedex';
     CREATE USER IF NOT EXISTS 'ixdedex'@'127.0.0.1' IDENTIFIED BY 'ixdedex';
-    GRANT ALL ON XSNbd.* TO 'ixdedex'@'localhost';
     GRANT ALL ON XSNbd.* TO 'ixdedex'@'127.0.0.1';"
 mysql XSNbd < src/schema.sql
 if ! (echo > /dev/tcp/127.0.0.1/8080) 2>/dev/null; then
