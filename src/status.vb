@@ -80,7 +80,8 @@ Module Status
 
         End If
 
-        If engineON() = True And Push = "1" And getGS() >= 0 And getOnground() = True And Salida = False Then
+        ' Engines started during the pushback, until its end is recorded.
+        If engineON() = True And Push = "1" And getGS() >= 0 And getOnground() = True And Salida = False And Fin_retroceso = "0" Then
             _Msg = StatusRetroceso
 
             ModificarStatus(12, "status=" & _Msg)

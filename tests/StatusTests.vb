@@ -24,6 +24,19 @@ Public Class StatusTests
     End Sub
 
     <Test>
+    Public Sub TrasElFinDelRetrocesoNoVuelveElRetroceso()
+        NuevoVuelo()
+        Embarque = "1" : Push = "1"
+
+        Assert.That(Fase("gs=0", "onground=1", "engines=1"), [Is].EqualTo(StatusFinRetroceso))
+        ' Waiting with engines running, or stopping on the way to the runway, changes nothing.
+        Assert.That(Fase("gs=0", "onground=1", "engines=1"), [Is].Empty)
+        Assert.That(Fase("gs=15", "onground=1", "engines=1"), [Is].EqualTo(StatusRodando))
+        Assert.That(Fase("gs=0", "onground=1", "engines=1"), [Is].Empty)
+        Assert.That(LineaStatus(12), [Is].EqualTo("status=" & StatusRodando))
+    End Sub
+
+    <Test>
     Public Sub FrustradaYMotorYAlAire()
         NuevoVuelo()
         Salida = True : Crucero = "1" : Descenso = "1"
