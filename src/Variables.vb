@@ -69,10 +69,10 @@ Module Variables
 
 
     ''' <summary>
-    ''' MySQL Connector/NET key=value pairs separated by semicolons, with the port given explicitly
-    ''' as 3306.
+    ''' MySQL Connector/NET key=value pairs separated by semicolons. Inicio reads them from
+    ''' config.txt (conexion), so no database account is compiled into the program.
     ''' </summary>
-    Public cadenaConexion As String = "server=203.0.113.10;database=XSNbd;user id=YOUR_DB_USER;password=YOUR_DB_PASSWORD;port=3306;"
+    Public cadenaConexion As String = ""
 
     Public Property Avatar As String
     Public Property Salida As Boolean

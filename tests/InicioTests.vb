@@ -24,6 +24,9 @@ Public Class InicioTests
         Assert.That({ReservasID, Origen, Destino, Altitud}, [Is].EqualTo({"9001", "EDDF", "LPPT", "35000"}))
         Assert.That({IAOr, IADes}, [Is].EqualTo({"DE", "PR"}))
         Assert.That(File.ReadAllLines("status.txt"), [Is].EqualTo({"embarque=0", "push=0", "rodando=0", "finRetroceso=0", "despegue=0", "frustrada=0", "crucero=0", "aprox=0", "aterrizando=0", "aterrizado=0", "descenso=0", "rodando=0", "status=", "salida=0", "escala=0", "despegueEscala=0", "distancia=0"}))
+        ' The database account comes from config.txt alone: the program's own strings hold none.
+        Dim programa = File.ReadAllBytes(GetType(Inicio).Assembly.Location).Where(Function(b) b <> 0).ToArray()
+        Assert.That(Text.Encoding.ASCII.GetString(programa).Contains("password="), [Is].False, "an account in the program")
     End Sub
 
     <Test>
