@@ -306,7 +306,7 @@ Module Idiomas
             ' would allow that break.
             CerrarMensaje = "Êtes-vous sûr" & ChrW(160) & "?, toutes les données seront perdues"
             CerrarTitulo2 = "Fermer IxdeDex"
-            CerrarMensaje2 = "¿Está Seguro?, toutes les données seront conservées"
+            CerrarMensaje2 = "Êtes-vous sûr" & ChrW(160) & "?, toutes les données seront conservées"
             NoADSLmensaje = "Il n'y a pas de connexion au serveur, le simulateur s'arrêtera"
             PirepManualTitulo = "Envoyer un rapport manuel"
             PirepManualMensaje = "Êtes-vous sûr? Le vol sera signalé"
