@@ -28,7 +28,7 @@ Module Status
     ''' aircraft index below are read from the simulator at that moment and are not refreshed
     ''' afterwards.
     ''' </summary>
-    Private _AltitudINT As Integer = GetMSL()
+    Private _AltitudINT As Integer = getMSL()
     Private _Crucero As String = "0"
     Private _IndiceAvion As Integer = IndiceCombustible()
     Private _IndiceApp As Integer
